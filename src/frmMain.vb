@@ -501,11 +501,11 @@ Public Class frmMain
         ' other name, including one ending in ".CSV", goes to WAV.
         If convok And convDestfname.Length >= 5 Then
             If convDestfname.LastIndexOf(".csv") > 0 Then
-                ' Result codes without a Case here show no message.
+                ' Code 2 means written, but with more samples than some applications read.
                 Select Case FileConvCSV(convSrcfname, convDestfname)
                     Case 0
                         DispOKMessage("正常に終了しました")
-                    Case 1
+                    Case 2
                         DispOKMessage("アプリケーションによっては全データを読込むことができません")
                     Case 10
                         DispErrorMessage("変換元のファイル読込みを失敗しました")
