@@ -24,6 +24,22 @@ Public Class MainWindowTests
     End Function
 
     <Fact>
+    Public Sub Program_StartsWithItsMainWindow()
+        Dim start As New ProcessStartInfo("mono", """" & GetType(frmMain).Assembly.Location & """") With {.UseShellExecute = False}
+        start.EnvironmentVariables("HOME") = Folder
+        ' The main window's Load saves the state of every channel.
+        Dim saved As String = Path.Combine(Folder, ".mono/registry/CurrentUser/software/vb and vba program settings/unitaccvin/settingid15/values.xml")
+        Using program As Process = Process.Start(start)
+            WaitFor(Function() File.Exists(saved) Or program.HasExited, 30000)
+            Dim exited As Boolean = program.HasExited
+            If Not exited Then program.Kill()
+            program.WaitForExit()
+            Assert.False(exited)
+            Assert.True(File.Exists(saved))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Start_OpensChannel0OnAFirstRunAndReopensSavedChannels()
         SaveChannel(2, "devflg", "True")
         SaveChannel(9, "devflg", "True")   ' saved open, but not connected
