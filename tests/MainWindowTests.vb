@@ -79,7 +79,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub SetButton_SavesTheSettingsAndProgramsTheOpenUnit()
+    Public Sub SetButton_SavesTheSettingsForTheNextStart()
         Dim frm As frmMain = StartMain()
         Answer(Sub(f)
                    Dim dlg As dlgSetting = DirectCast(f, dlgSetting)
