@@ -502,6 +502,7 @@ Public Class frmGraph
 		Dim xmin As Integer = CInt(txtXMin.Text)
 		Dim xmax As Integer = CInt(txtXMax.Text)
 		Dim nmove As Integer = mGrDatanum \ 2
+		If mScrollNum = 0 Then mScrollNum = nmove
 		If flg Then
 			If xmax < mReadDatbuf.Count Then
 				If xmax + mScrollNum > mReadDatbuf.Count Then

@@ -123,6 +123,20 @@ Public Class GraphTests
     End Sub
 
     <Fact>
+    Public Sub AFileLongerThanOneView_ScrollsFromItsFirstView()
+        Dim longFile As String = Path.Combine(Folder, "long150k.tu6")
+        Dim longSetting As CHSETTING = Setting
+        longSetting.TotalLen = 150000
+        WriteTu6(longFile, longSetting, Enumerable.Repeat(0S, 150000))
+        Dim graph As frmGraph = OpenGraph(longFile)
+        Assert.Equal({"1", "100000"}, {graph.txtXMin.Text, graph.txtXMax.Text})
+        ClickOn(graph.btnGrRight)
+        Assert.Equal({"50000", "150000"}, {graph.txtXMin.Text, graph.txtXMax.Text})
+        ClickOn(graph.btnGrLeft)
+        Assert.Equal({"1", "100000"}, {graph.txtXMin.Text, graph.txtXMax.Text})
+    End Sub
+
+    <Fact>
     Public Sub Print_OpensThePreviewOfThePage()
         Dim graph As frmGraph = OpenGraph()
         Dim preview As PrintPreviewDialog = Nothing
