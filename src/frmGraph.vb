@@ -128,7 +128,7 @@ Public Class frmGraph
 		End If
 		If rdnum > 0 Then
 			minN = 1
-			maxN = mReadDatbuf.Count
+			maxN = rdnum
 			mDatnum = mReadDatbuf.Count
 			maxN = GetChartDataBuff(minN, maxN)
 			mXInitMin = minN
@@ -219,7 +219,7 @@ Public Class frmGraph
 			calbuf = DirectCast(orgbuf.Clone, ArrayList)
 			Exit Sub
 		End If
-		smpl = rdatnum \ addnum
+		smpl = (rdatnum + addnum - 1) \ addnum
 		cnt = 0
 		calbuf.Clear()
 		For i As Integer = 1 To smpl
@@ -325,9 +325,10 @@ Public Class frmGraph
 				fs.Close()
 			End Using
 		Catch ex As Exception
+			Call DispErrorMessage(ex.Message)
 		End Try
-		' Open and header errors are swallowed. The result is then the count read so far, which is
-		' 0 if nothing was read.
+		' Open and header errors are shown. The result is then the count read so far, which is 0 if
+		' nothing was read.
 		ReadFileData = readdnum
 	End Function
 	Private Sub DeleteGraphFormList()
@@ -498,42 +499,46 @@ Public Class frmGraph
 		End If
 	End Sub
 	Private Sub GraphScroll(flg As Boolean)
-		Dim schok As Boolean = False
-		Dim xmin As Integer = CInt(txtXMin.Text)
-		Dim xmax As Integer = CInt(txtXMax.Text)
-		Dim nmove As Integer = mGrDatanum \ 2
-		If mScrollNum = 0 Then mScrollNum = nmove
-		If flg Then
-			If xmax < mReadDatbuf.Count Then
-				If xmax + mScrollNum > mReadDatbuf.Count Then
-					xmax = mReadDatbuf.Count
-				Else
-					xmax = xmax + mScrollNum
+		Try
+			Dim schok As Boolean = False
+			Dim xmin As Integer = CInt(txtXMin.Text)
+			Dim xmax As Integer = CInt(txtXMax.Text)
+			Dim nmove As Integer = mGrDatanum \ 2
+			If mScrollNum = 0 Then mScrollNum = nmove
+			If flg Then
+				If xmax < mReadDatbuf.Count Then
+					If xmax + mScrollNum > mReadDatbuf.Count Then
+						xmax = mReadDatbuf.Count
+					Else
+						xmax = xmax + mScrollNum
+					End If
+					' The width stays 2 × mScrollNum and the window stops at the last sample. Example:
+					' 1 to 1000 with 1200 samples moves to 200 to 1200.
+					xmin = xmax - (mScrollNum * 2)
+					schok = True
 				End If
-				' The width stays 2 × mScrollNum and the window stops at the last sample. Example:
-				' 1 to 1000 with 1200 samples moves to 200 to 1200.
-				xmin = xmax - (mScrollNum * 2)
-				schok = True
-			End If
-		Else
-			If xmin > 1 Then
-				If xmin - mScrollNum <= 0 Then
-					xmin = 1
-					xmax = xmin + (mScrollNum * 2) - 1
-				Else
-					xmin = xmin - mScrollNum
-					xmax = xmin + (mScrollNum * 2)
+			Else
+				If xmin > 1 Then
+					If xmin - mScrollNum <= 0 Then
+						xmin = 1
+						xmax = xmin + (mScrollNum * 2) - 1
+					Else
+						xmin = xmin - mScrollNum
+						xmax = xmin + (mScrollNum * 2)
+					End If
+					schok = True
 				End If
-				schok = True
 			End If
-		End If
-		If schok Then
-			mXMin = xmin
-			mXMax = xmax
-			ResetChartData(mXMin, mXMax, mYMin, mYMax)
-			txtXMin.Text = mXMin.ToString
-			txtXMax.Text = mXMax.ToString
-		End If
+			If schok Then
+				mXMin = xmin
+				mXMax = xmax
+				ResetChartData(mXMin, mXMax, mYMin, mYMax)
+				txtXMin.Text = mXMin.ToString
+				txtXMax.Text = mXMax.ToString
+			End If
+		Catch ex As Exception
+			Call DispErrorMessage("入力に誤りがあります")
+		End Try
 	End Sub
 	Private Function ResetChartData(minN As Integer, maxN As Integer, minV As Double, maxV As Double)
 		Dim minN2 As Integer
@@ -584,6 +589,7 @@ Public Class frmGraph
 
 			objPreview.ShowDialog()
 		Catch ex As Exception
+			MessageBox.Show(ex.Message)
 		End Try
 	End Sub
 	Private Sub btnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click

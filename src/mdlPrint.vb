@@ -64,10 +64,13 @@ Module mdlPrint
                 objPreview.Document = objDoc
                 If objDoc.DefaultPageSettings.Landscape = False Then
                     ' PaperSize is in hundredths of an inch, and * 0.254 converts it to mm. For
-                    ' example, A4 width 827 gives 210.06. In landscape the previous values are
-                    ' kept, which are 0 if never set.
+                    ' example, A4 width 827 gives 210.06. In landscape width and height are
+                    ' swapped.
                     mPrPaperH = CSng(objDoc.DefaultPageSettings.PaperSize.Height * 0.254)
                     mPrPaperW = CSng(objDoc.DefaultPageSettings.PaperSize.Width * 0.254)
+                Else
+                    mPrPaperH = CSng(objDoc.DefaultPageSettings.PaperSize.Width * 0.254)
+                    mPrPaperW = CSng(objDoc.DefaultPageSettings.PaperSize.Height * 0.254)
                 End If
                 ' Prints directly; the preview dialog only receives the document.
                 objDoc.Print()
@@ -211,6 +214,7 @@ Module mdlPrint
         Dim sb1 As New SolidBrush(Color.Black)
         ' The caption is drawn 1 mm inside the image's top-left corner.
         mGr.DrawString(CStr(prDatainfo(11)), gPrFontChart, sb1, lockX + 1, lockY + 1)
+        sb1.Dispose()
 
     End Sub
 

@@ -98,6 +98,10 @@ Public Class GraphTests
         Assert.Equal({"最大値に取込みデータ数以上の値が入力されました"}, Messages)
         Assert.Equal(801, Points(graph).Count)
 
+        graph.txtXMin.Text = "abc"
+        ClickOn(graph.btnGrRight)
+        Assert.Equal("入力に誤りがあります", Messages(1))
+
         ClickOn(graph.btnSetXAll)
         Assert.Equal({"1", "2000"}, {graph.txtXMin.Text, graph.txtXMax.Text})
         Assert.Equal(2000, Points(graph).Count)
@@ -127,17 +131,28 @@ Public Class GraphTests
         Dim longFile As String = Path.Combine(Folder, "long150k.tu6")
         Dim longSetting As CHSETTING = Setting
         longSetting.TotalLen = 150000
-        WriteTu6(longFile, longSetting, Enumerable.Repeat(0S, 150000))
+        WriteTu6(longFile, longSetting, Enumerable.Repeat(0S, 100000).Concat(Enumerable.Repeat(3200S, 50000)))
         Dim graph As frmGraph = OpenGraph(longFile)
         Assert.Equal({"1", "100000"}, {graph.txtXMin.Text, graph.txtXMax.Text})
+        Assert.Equal(Volts(0), Points(graph).Max(Function(p) p.YValues(0)))
         ClickOn(graph.btnGrRight)
         Assert.Equal({"50000", "150000"}, {graph.txtXMin.Text, graph.txtXMax.Text})
+        Assert.Equal(Volts(3200), Points(graph).Max(Function(p) p.YValues(0)), 6)
         ClickOn(graph.btnGrLeft)
         Assert.Equal({"1", "100000"}, {graph.txtXMin.Text, graph.txtXMax.Text})
     End Sub
 
+    ''' <summary>Chooses the orientation in Mono's page setup dialog and accepts it.</summary>
+    Private Shared Function SetUpPage(orientation As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim group As Control = f.Controls.Cast(Of Control).Single(Function(c) c.Text = "Orientation")
+                   DirectCast(group.Controls.Cast(Of Control).Single(Function(c) c.Text.Replace("&", "") = orientation), RadioButton).Checked = True
+                   DirectCast(f.AcceptButton, Button).PerformClick()
+               End Sub
+    End Function
+
     <Fact>
-    Public Sub Print_OpensThePreviewOfThePage()
+    Public Sub Print_OpensThePreviewOfThePage_AndPrintsInTheOrientationSetUp()
         Dim graph As frmGraph = OpenGraph()
         Dim preview As PrintPreviewDialog = Nothing
         Answer(Sub(f)
@@ -152,5 +167,15 @@ Public Class GraphTests
         Assert.True(graph.PrintDocument1.DefaultPageSettings.Landscape)
         Assert.Equal({mFile, "2000", "10.0KHz", "×10", "2000", "20", "立上り", "0.25", "[V]"},
                      {0, 2, 4, 5, 7, 8, 9, 10, 11}.Select(Function(i) CStr(prDatainfo(i))))
+
+        ' The preview's print button: page setup, then the page laid out on the paper chosen.
+        Answer(SetUpPage("Portrait"))
+        graph.OutPrinter()
+        Dim paper As Printing.PaperSize = graph.PrintDocument1.DefaultPageSettings.PaperSize
+        Assert.Equal(CSng(paper.Width * 0.254), mPrPaperW)
+        Answer(SetUpPage("Landscape"))
+        graph.OutPrinter()
+        Assert.True(graph.PrintDocument1.DefaultPageSettings.Landscape)
+        Assert.Equal({CSng(paper.Height * 0.254), CSng(paper.Width * 0.254)}, {mPrPaperW, mPrPaperH})
     End Sub
 End Class
