@@ -31,7 +31,10 @@ Public Class dlgFileSave
             Next
             ' The caller gets the path without the extension, e.g. "C:\work\a.tu6" becomes
             ' "C:\work\a".
-            gSmpFilename = strFileName.Replace(".tu6", "") '.tu6取り除いた
+            gSmpFilename = strFileName
+            If strFileName.EndsWith(BINARYEXT, StringComparison.OrdinalIgnoreCase) Then
+                gSmpFilename = strFileName.Substring(0, strFileName.Length - BINARYEXT.Length) '.tu6取り除いた
+            End If
 
             '呼出元にNext指示
             Me.DialogResult = System.Windows.Forms.DialogResult.OK

@@ -443,7 +443,7 @@ Public Class frmMain
                                 DispErrorMessage("サンプリング開始エラー発生のため" & "[ID" & CStr(i) & "]" & "の接続はサンプリングできません")
                             End If
                         Else
-                            WriteCHFileClose(i)
+                            CHStopClose(i)
                             DispErrorMessage("ファイルエラー発生のため" & "[ID" & CStr(i) & "]" & "の接続はサンプリングできません")
                         End If
 

@@ -235,7 +235,7 @@ Public Function WriteCHFileOpen(ByVal chno As Short) As Boolean
         Next
         retcode = True
     Catch ex As Exception
-
+        If gCHSampling(chno).fsW IsNot Nothing Then gCHSampling(chno).fsW.Close()
     End Try
     WriteCHFileOpen = retcode
 End Function

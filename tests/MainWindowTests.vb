@@ -178,11 +178,20 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub Record_WithNoUnitOpen_SaysSo()
+    Public Sub Record_WithNoUnitOpenOrAFileThatCantBeMade_SaysSo()
         SaveChannel(0, "devflg", "False")
         Dim frm As frmMain = StartMain()
         ClickOn(frm.btnSampling)
         Assert.Equal({"サンプリングするチャンネルが選択されていません"}, Messages)
+        Assert.True(Idle(frm))
+
+        ClickOn(frm.CheckBox0)
+        Directory.CreateDirectory(Path.Combine(Folder, "nofile_ID0.tu6"))
+        gCHSampling(0).fsW = Nothing   ' as at the program's first recording
+        AnswerRecording("nofile")
+        ClickOn(frm.btnSampling)
+        Assert.Equal("ファイルエラー発生のため[ID0]の接続はサンプリングできません", Messages(1))
+        Assert.False(frm.CheckBox0.Checked)
         Assert.True(Idle(frm))
     End Sub
 
