@@ -19,9 +19,7 @@ Public Class dlgFileSave
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             'ファイル名取得
             Dim strFileName As String
-            Dim strFileDir As String
             strFileName = SaveFileDialog1.FileName
-            strFileDir = System.IO.Path.GetDirectoryName(strFileName)
             'ファイルメモの保存
             Dim i As Byte
             ' Memos are copied only after the file dialog returns OK, so cancelling leaves

@@ -569,7 +569,6 @@ Public Class frmGraph
 				' and height are swapped because the page is set to landscape.
 				mPrPaperH = objDoc.DefaultPageSettings.PaperSize.Width * 0.254
 				mPrPaperW = objDoc.DefaultPageSettings.PaperSize.Height * 0.254
-				Dim printContainer As Image = Ts.Items(0).Image
 				Dim toolStripButton As ToolStripButton = New ToolStripButton()
 				toolStripButton.DisplayStyle = ToolStripItemDisplayStyle.Image
 				toolStripButton.Image = Ts.Items(0).Image

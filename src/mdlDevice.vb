@@ -10,7 +10,6 @@ Module mdlDevice
     ''' </summary>
     Public Function DeviceOpen(ByVal chno As Short) As Short
         Dim retcode As Short
-        Dim RetStr As String
 
         retcode = 99
         retcode = Tusbs01vin1_Device_Open(chno)

@@ -43,7 +43,6 @@ Module mdlPrint
     ''' are millimetres, so every coordinate below is in mm.
     ''' </summary>
     Public Sub PrintMeasGraph(ByVal e As PrintPageEventArgs)
-        Dim prLine As Short
         '印刷で描画するためのオブジェクト
         mGr = e.Graphics
         mGr.PageUnit = GraphicsUnit.Millimeter
@@ -207,7 +206,6 @@ Module mdlPrint
         imgHeight = CInt((imgWidth) / mPageMult)
         lockX = CInt((mPrPaperW - imgWidth) \ 2)
         lockY = 70
-        Dim pa As Integer
 
         mGr.DrawImage(mGrImage, lockX, lockY, imgWidth, imgHeight)
 
