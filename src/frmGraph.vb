@@ -52,7 +52,7 @@ Public Class frmGraph
 		DeleteGraphFormList()
 	End Sub
 
-	Private Sub dlgGraph_Load(sender As Object, e As EventArgs) Handles Me.Load
+	Private Sub frmGraph_Load(sender As Object, e As EventArgs) Handles Me.Load
 		'  グラフ表示したフォームをリストに登録
 		MyChart.MyChartObject = Me.Chart1
 		' Closing removes only the first matching entry, so each open form accounts for one entry

@@ -31,7 +31,7 @@ Public Class frmMain
         For i = 0 To mchkCH.Length - 1
             ' Click is used rather than CheckedChanged so that setting Checked in code (at load,
             ' after errors or during sampling) never re-runs DeviceOpen or DeviceClose.
-            AddHandler mchkCH(i).Click, AddressOf mchkCH_CheckedChanged
+            AddHandler mchkCH(i).Click, AddressOf mchkCH_Click
         Next
 
         ReDim mBtnSet(15)
@@ -142,7 +142,7 @@ Public Class frmMain
         SaveSetting(tusbname, key, "devflg", CStr(gCHSampling(chno).devflg))
     End Sub
 
-    Private Sub mchkCH_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mchkCH_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim index As Byte
         Dim devno As Short
         Dim chBox As CheckBox
