@@ -17,7 +17,7 @@ Module TUSBSVI1
     End Sub
 
     ''' <summary>
-    ''' ClockN comes before ClockM here, the reverse of CalicSmpclock(m, n).
+    ''' ClockN comes before ClockM here, the reverse of CalcSmpclock(m, n).
     ''' </summary>
     <DllImport("TUSBSVI1.DLL", EntryPoint:="Tusbs01vin1_Timer_Set", CallingConvention:=CallingConvention.Cdecl)>
     Public Function Tusbs01vin1_Timer_Set(ByVal id As Short, ByVal ClockN As Byte, _

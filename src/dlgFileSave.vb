@@ -1,6 +1,6 @@
 Public Class dlgFileSave
     Dim mMemotext() As System.Windows.Forms.TextBox
-    Dim mMemoTitel() As String = { _
+    Dim mMemoTitle() As String = { _
         "メモ１", _
         "メモ２", _
         "メモ３", _

@@ -344,7 +344,7 @@ Public Class frmGraph
 		TextBox1.Text = mFilepathname
 		lblDate.Text = mSmpdateStr
 		lblDatanum.Text = mDatnum.ToString
-		lblSetdat2.Text = GetSmpclockString(CalicSmpclock(mSetting.ClockM, mSetting.ClockN))
+		lblSetdat2.Text = GetSmpclockString(CalcSmpclock(mSetting.ClockM, mSetting.ClockN))
 		lblSetdat3.Text = GetStrRange(mSetting.rangeflg)
 		lblSetdat5.Text = mSetting.TotalLen.ToString
 		lblSetdat6.Text = mSetting.pretrg.ToString
@@ -363,7 +363,7 @@ Public Class frmGraph
 		Dim numval As Double
 		Dim bnum As Byte
 		Dim stdv As Integer
-		Dim quotinent As Integer
+		Dim quotient As Integer
 
 		minus = True
 		If datV < 0 Then
@@ -392,8 +392,8 @@ Public Class frmGraph
 					Else
 						bnum -= 2
 						stdv = CInt(numval ^ bnum)
-						quotinent = vala \ stdv
-						vala = (quotinent + 1) * stdv
+						quotient = vala \ stdv
+						vala = (quotient + 1) * stdv
 					End If
 				End If
 			End If

@@ -278,7 +278,7 @@ Public Class frmMain
         End Try
     End Sub
 
-    Private Sub DispResultBakccol(chno As Short, flg As Boolean)
+    Private Sub DispResultBackColor(chno As Short, flg As Boolean)
 
         If flg Then
             mlblCH(chno).BackColor = System.Drawing.ColorTranslator.FromOle(RGB(128, 255, 128))
@@ -301,7 +301,7 @@ Public Class frmMain
                 rt = Tusbs01vin1_Sampling_Trigger(i)
                 If rt Then
                     rt = StopCHSampling(i)
-                    DispResultBakccol(i, False)
+                    DispResultBackColor(i, False)
                 Else
                     btnSoftTrg.Enabled = False
                 End If
@@ -407,7 +407,7 @@ Public Class frmMain
             If gCHSampling(i).mflg Then
                 WriteCHFileClose(i)
                 StopCHSampling(i)
-                DispResultBakccol(i, True)
+                DispResultBackColor(i, True)
             End If
         Next
     End Sub
@@ -625,7 +625,7 @@ Public Class frmMain
         Return rt
     End Function
 
-    Private Sub DispBakccolSmpResult(chno As Short, flg As Boolean)
+    Private Sub DispBackColorSmpResult(chno As Short, flg As Boolean)
 
         If flg Then
             mlblCH(chno).BackColor = System.Drawing.ColorTranslator.FromOle(RGB(128, 255, 128))
@@ -652,9 +652,9 @@ Public Class frmMain
                         WriteCHFileClose(i)
                         StopCHSampling(i)
                         If chres = 1 Then
-                            DispBakccolSmpResult(i, True)
+                            DispBackColorSmpResult(i, True)
                         Else
-                            DispBakccolSmpResult(i, False)
+                            DispBackColorSmpResult(i, False)
                         End If
                     End If
                 End If

@@ -112,8 +112,8 @@ End Function
 ''' Divides 48 MHz by m * 10^n. For example, m = 48 and n = 3 give 48000000 / 48000 = 1000 Hz.
 ''' Because / is floating-point, m = 0 yields Infinity rather than an exception.
 ''' </summary>
-Public Function CalicSmpclock(ByVal m As Integer, ByVal n As Short) As Double
-    CalicSmpclock = (48000000 / (m * 10 ^ n))
+Public Function CalcSmpclock(ByVal m As Integer, ByVal n As Short) As Double
+    CalcSmpclock = (48000000 / (m * 10 ^ n))
 End Function
 
 Public Function GetSmpclockString(ByVal smpV As Double) As String
@@ -386,7 +386,7 @@ Public Function FileConvCSV(ByVal fname1 As String, ByVal fname2 As String) As B
             WriteLine(FileNo, "メモ３", memo(2))
             WriteLine(FileNo, "メモ４", memo(3))
             WriteLine(FileNo, "メモ５", memo(4))
-            WriteLine(FileNo, "サンプリングクロック", GetSmpclockString(CalicSmpclock(tsetting.ClockM, tsetting.ClockN)))
+            WriteLine(FileNo, "サンプリングクロック", GetSmpclockString(CalcSmpclock(tsetting.ClockM, tsetting.ClockN)))
             WriteLine(FileNo, "レンジ", GetStrRange(tsetting.rangeflg))
             WriteLine(FileNo, "全取込み長", CStr(tsetting.TotalLen))
             WriteLine(FileNo, "プレトリガ長", CStr(tsetting.pretrg))
@@ -464,7 +464,7 @@ Public Function FileConvWAV(ByVal fname1 As String, ByVal fname2 As String) As B
             wavhead.chnum = 1
             ' CInt rounds a fractional rate. For example, m = 7 and n = 3 give 6857.14, which
             ' becomes 6857.
-            smpV = CInt(CalicSmpclock(tsetting.ClockM, tsetting.ClockN))
+            smpV = CInt(CalcSmpclock(tsetting.ClockM, tsetting.ClockN))
             wavhead.smprate = smpV
             ' Bytes per second equal rate * 2, because each block is one channel of two bytes.
             wavhead.datrate = smpV * 2

@@ -197,21 +197,21 @@ Module mdlPrint
 
     End Sub
     Private Sub PrintDataGraph()
-        Dim lockX, lockY As Integer
+        Dim locX, locY As Integer
         Dim imgWidth, imgHeight As Integer
         ' The image takes 75% of the paper width, and height = width / mPageMult, so mPageMult is
         ' the width-to-height ratio. For example, 210 mm with a ratio of 1.5 gives 158 x 105 at x
         ' = 26, y = 70.
         imgWidth = CInt(mPrPaperW * 0.75)
         imgHeight = CInt((imgWidth) / mPageMult)
-        lockX = CInt((mPrPaperW - imgWidth) \ 2)
-        lockY = 70
+        locX = CInt((mPrPaperW - imgWidth) \ 2)
+        locY = 70
 
-        mGr.DrawImage(mGrImage, lockX, lockY, imgWidth, imgHeight)
+        mGr.DrawImage(mGrImage, locX, locY, imgWidth, imgHeight)
 
         Dim sb1 As New SolidBrush(Color.Black)
         ' The caption is drawn 1 mm inside the image's top-left corner.
-        mGr.DrawString(CStr(prDatainfo(11)), gPrFontChart, sb1, lockX + 1, lockY + 1)
+        mGr.DrawString(CStr(prDatainfo(11)), gPrFontChart, sb1, locX + 1, locY + 1)
         sb1.Dispose()
 
     End Sub
