@@ -149,7 +149,7 @@ Public Class frmGraph
 
 	Private Function GetChartDataBuff(minData As Integer, maxData As Integer) As Integer
 		Dim rdatnum As Integer
-		Dim scherr As Integer
+		Dim calnum As Integer
 		Dim grdnum As Integer
 		Dim calbuf As ArrayList = New ArrayList
 
@@ -166,13 +166,13 @@ Public Class frmGraph
 		' Up to CALDNUM points are drawn as they are. Up to GRDATMAX, one pass gives at most 10000
 		' points. Above that, a first pass gives at most 100000 points and a second pass at most
 		' 10000.
-		scherr = calbuf.Count
+		calnum = calbuf.Count
 		grdnum = CALDNUM
-		If scherr <= grdnum Then
+		If calnum <= grdnum Then
 			'表示範囲のデータが10000点以下の時はそのまま使用
 			mGrdbuf = DirectCast(calbuf.Clone, ArrayList)
 		Else
-			If scherr > GRDATMAX Then
+			If calnum > GRDATMAX Then
 				grdnum = GRDATMAX
 				rdatnum = GRDATMAX
 			End If
@@ -198,7 +198,7 @@ Public Class frmGraph
 	Private Sub SetZoomoutData(ByRef calbuf As ArrayList, orgbuf As ArrayList, grdnum As Integer)
 		Dim rdatnum As Integer
 		Dim addnum As Integer
-		Dim scherr As Integer
+		Dim remainder As Integer
 		Dim smpl As Integer
 		Dim cnt As Integer
 		Dim tmpAr As ArrayList = New ArrayList
@@ -207,8 +207,8 @@ Public Class frmGraph
 
 		rdatnum = orgbuf.Count
 		addnum = rdatnum \ grdnum
-		scherr = rdatnum Mod addnum
-		If scherr <> 0 Then
+		remainder = rdatnum Mod addnum
+		If remainder <> 0 Then
 			addnum += 1
 		End If
 		' 1/2の時
@@ -355,19 +355,19 @@ Public Class frmGraph
 
 	''' <summary>
 	''' Rounds the magnitude up to a coarser step and keeps the sign. Examples: 7 gives 8, 45 gives
-	''' 47, 1234 gives 1300, 0.05 gives 0.06. minus is True for input that is not negative.
+	''' 47, 1234 gives 1300, 0.05 gives 0.06.
 	''' </summary>
 	Private Function GetGraphRangeValue(datV As Double) As Double
-		Dim minus As Boolean
+		Dim plus As Boolean
 		Dim vala As Double
 		Dim numval As Double
 		Dim bnum As Byte
 		Dim stdv As Integer
 		Dim quotient As Integer
 
-		minus = True
+		plus = True
 		If datV < 0 Then
-			minus = False
+			plus = False
 		End If
 		vala = Math.Abs(datV)
 		numval = 10.0
@@ -400,7 +400,7 @@ Public Class frmGraph
 		Catch ex As Exception
 
 		End Try
-		If Not minus Then
+		If Not plus Then
 			vala *= -1
 		End If
 		Return vala
@@ -541,11 +541,11 @@ Public Class frmGraph
 		End Try
 	End Sub
 	Private Function ResetChartData(minN As Integer, maxN As Integer, minV As Double, maxV As Double)
-		Dim minN2 As Integer
+		Dim rdatnum As Integer
 
-		minN2 = GetChartDataBuff(minN, maxN)
+		rdatnum = GetChartDataBuff(minN, maxN)
 		Call SetChartData(minN, maxN, minV, maxV)
-		ResetChartData = minN2
+		ResetChartData = rdatnum
 	End Function
 
 	Private Sub btnGrLeft_Click(sender As Object, e As EventArgs) Handles btnGrLeft.Click

@@ -144,7 +144,7 @@ Public Class frmMain
 
     Private Sub mchkCH_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim index As Byte
-        Dim devno As Short
+        Dim retcode As Short
         Dim chBox As CheckBox
 
         chBox = CType(sender, System.Windows.Forms.CheckBox)
@@ -156,11 +156,11 @@ Public Class frmMain
                 ' A return of 0 means the unit opened. Any other value is an error code. On
                 ' failure the box is unchecked, and because Click is not raised by that, the
                 ' handler does not re-enter.
-                devno = DeviceOpen(index)
-                If devno = 0 Then
+                retcode = DeviceOpen(index)
+                If retcode = 0 Then
                     gCHSampling(index).devflg = True
                 Else
-                    DispDevErrorMsg(devno)
+                    DispDevErrorMsg(retcode)
                     mchkCH(index).Checked = False
                 End If
             Else
@@ -351,17 +351,17 @@ Public Class frmMain
     ''' </summary>
     Private Function ConvDeviceLevelValue(chno As Short) As Short
         Dim rt As Short
-        Dim rangeflg As Short
+        Dim rangemult As Short
 
         Select Case gCHSampling(chno).setting.rangeflg
             Case 0
-                rangeflg = 1
+                rangemult = 1
             Case 1
-                rangeflg = 10
+                rangemult = 10
             Case 2
-                rangeflg = 100
+                rangemult = 100
         End Select
-        rt = CShort(Math.Round(gCHSampling(chno).setting.trglevel * 6400)) * rangeflg
+        rt = CShort(Math.Round(gCHSampling(chno).setting.trglevel * 6400)) * rangemult
         Return rt
     End Function
 
