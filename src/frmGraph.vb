@@ -160,7 +160,7 @@ Public Class frmGraph
 
 		Else
 			For i As Integer = minData To maxData
-				calbuf.Add(CDbl(mReadDatbuf((i - 1))))
+				calbuf.Add(CDbl(mReadDatbuf(i - 1)))
 			Next
 		End If
 		' Up to CALDNUM points are drawn as they are. Up to GRDATMAX, one pass gives at most 10000
@@ -246,13 +246,12 @@ Public Class frmGraph
 
 
 	Private Sub GetDataMaxmin(ByRef minV As Double, ByRef maxV As Double, datbuf As ArrayList)
-		Dim datary As ArrayList = New ArrayList
+		Dim datary As ArrayList = DirectCast(datbuf.Clone, ArrayList)
 
-		datary = DirectCast(datbuf.Clone, ArrayList)
 		If datary.Count > 0 Then
 			datary.Sort()
 			minV = CDbl(datary(0))
-			maxV = CDbl(datary((datary.Count - 1)))
+			maxV = CDbl(datary(datary.Count - 1))
 		End If
 		' A flat signal would give a zero-height axis, so the range is widened. Example: all 0.05
 		' widens by 0.06 to -0.01 and 0.11. All 0, or an empty buffer, gives -1 to 1.
@@ -315,7 +314,7 @@ Public Class frmGraph
 						' When the file is shorter than its header says, TotalLen is lowered to
 						' the samples actually read. Any other read error stops reading and keeps
 						' the samples read so far.
-						If TypeOf (ex) Is EndOfStreamException Then
+						If TypeOf ex Is EndOfStreamException Then
 							mSetting.TotalLen = readdnum
 						End If
 						Exit Do
@@ -609,7 +608,7 @@ Public Class frmGraph
 	End Sub
 	Private Sub PrintDocument1_EndPrint(sender As Object, e As PrintEventArgs) Handles PrintDocument1.EndPrint
 		' PrintPage also runs while the preview is rendered; only a real print closes the preview.
-		If ((e.PrintAction <> PrintAction.PrintToPreview) AndAlso (PrintPreviewDialog1.IsDisposed = False)) Then
+		If e.PrintAction <> PrintAction.PrintToPreview AndAlso Not PrintPreviewDialog1.IsDisposed Then
 			PrintPreviewDialog1.Close()
 		End If
 	End Sub
@@ -626,13 +625,8 @@ Public Class frmGraph
 		Return itmp
 	End Function
 	Public Function GetMultGrsize() As Single
-		Dim gheight As Integer
-		Dim mxyz As Double
-
-		gheight = Chart1.Height
 		' Width-to-height ratio of the chart. Example: 754 / 367 ≈ 2.05 at the designed size.
-		mxyz = Chart1.Width / gheight
-		Return CSng(mxyz)
+		Return CSng(Chart1.Width / Chart1.Height)
 	End Function
 	Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
 		Dim grimg As Image = GetSamplingGraphImage()

@@ -90,20 +90,20 @@ Public Class frmMain
 
             gCHSampling(i).setting.unitflg = 0
             gCHSampling(i).setting.dcf = 1.0!
-            gCHSampling(i).setting.ClockM = CInt(GetSetting(tusbname, key, "clockM", CStr(480)))
-            gCHSampling(i).setting.ClockN = CByte(GetSetting(tusbname, key, "clockN", CStr(0)))
+            gCHSampling(i).setting.ClockM = CInt(GetSetting(tusbname, key, "clockM", "480"))
+            gCHSampling(i).setting.ClockN = CByte(GetSetting(tusbname, key, "clockN", "0"))
 
-            gCHSampling(i).setting.rangeflg = CByte(GetSetting(tusbname, key, "rangeflg", CStr(0)))
-            gCHSampling(i).setting.TotalLen = CInt(GetSetting(tusbname, key, "totallen", CStr(1)))
-            gCHSampling(i).setting.pretrg = CInt(GetSetting(tusbname, key, "pretrg", CStr(0)))
-            gCHSampling(i).setting.trgtype = CByte(GetSetting(tusbname, key, "trgtype", CStr(1)))
-            gCHSampling(i).setting.trglevel = CSng(GetSetting(tusbname, key, "trglevel", CStr(0)))
+            gCHSampling(i).setting.rangeflg = CByte(GetSetting(tusbname, key, "rangeflg", "0"))
+            gCHSampling(i).setting.TotalLen = CInt(GetSetting(tusbname, key, "totallen", "1"))
+            gCHSampling(i).setting.pretrg = CInt(GetSetting(tusbname, key, "pretrg", "0"))
+            gCHSampling(i).setting.trgtype = CByte(GetSetting(tusbname, key, "trgtype", "1"))
+            gCHSampling(i).setting.trglevel = CSng(GetSetting(tusbname, key, "trglevel", "0"))
 
             ' On a first run, only channel 0 defaults to open.
             If i = 0 Then
-                gCHSampling(i).devflg = CBool(GetSetting(tusbname, key, "devflg", CStr(1)))
+                gCHSampling(i).devflg = CBool(GetSetting(tusbname, key, "devflg", "1"))
             Else
-                gCHSampling(i).devflg = CBool(GetSetting(tusbname, key, "devflg", CStr(0)))
+                gCHSampling(i).devflg = CBool(GetSetting(tusbname, key, "devflg", "0"))
             End If
         Next
     End Sub
@@ -374,9 +374,9 @@ Public Class frmMain
         Dim triggerlevel As Short
 
         triggerlevel = ConvDeviceLevelValue(chno)
-        rt = Tusbs01vin1_Sampling_Stop(CShort(chno))
+        rt = Tusbs01vin1_Sampling_Stop(chno)
         If rt = 0 Then
-            rt = Tusbs01vin1_Sampling_Start(CShort(chno), CByte(gCHSampling(chno).setting.trgtype), triggerlevel, gCHSampling(chno).setting.pretrg, 1000000)
+            rt = Tusbs01vin1_Sampling_Start(chno, gCHSampling(chno).setting.trgtype, triggerlevel, gCHSampling(chno).setting.pretrg, 1000000)
         End If
         Return rt
     End Function
@@ -530,9 +530,8 @@ Public Class frmMain
         Dim rt As Boolean = False
         Dim appl = From name In gGraphFormList
                    Where name = fname
-        Dim ival As Integer = appl.Count
 
-        If ival >= 1 Then rt = True
+        If appl.Count >= 1 Then rt = True
         Return rt
     End Function
 

@@ -219,13 +219,13 @@ Public Function WriteCHFileOpen(ByVal chno As Short) As Boolean
         Wstr = MYVERSTR & gMyVersion
         gCHSampling(chno).bw.Write(Wstr)    'バージョンナンバー
         With gCHSampling(chno)
-            gCHSampling(chno).bw.Write(.setting.ClockM)
-            gCHSampling(chno).bw.Write(.setting.ClockN)
-            gCHSampling(chno).bw.Write(.setting.rangeflg)
-            gCHSampling(chno).bw.Write(.setting.TotalLen)
-            gCHSampling(chno).bw.Write(.setting.pretrg)
-            gCHSampling(chno).bw.Write(.setting.trgtype)
-            gCHSampling(chno).bw.Write(.setting.trglevel)
+            .bw.Write(.setting.ClockM)
+            .bw.Write(.setting.ClockN)
+            .bw.Write(.setting.rangeflg)
+            .bw.Write(.setting.TotalLen)
+            .bw.Write(.setting.pretrg)
+            .bw.Write(.setting.trgtype)
+            .bw.Write(.setting.trglevel)
         End With
         ' In a custom format, "/" and ":" are replaced by the current culture's separators.
         Wstr = gMeasStartDate.ToString("yyyy/M/d H:m:s")
@@ -298,7 +298,7 @@ Public Function ReadBinaryfile(ByVal fname As String, _
                     ' An early end of data still counts as success, and TotalLen shrinks to
                     ' the number actually read, which is zero if there are no samples. Any
                     ' other read error leaves the result False.
-                    If TypeOf (ex) Is EndOfStreamException Then
+                    If TypeOf ex Is EndOfStreamException Then
                         retcode = True
                         '下記データがないという場合終端にきたと判断する
                         setdata.TotalLen = rlen
@@ -492,8 +492,7 @@ Public Function FileConvWAV(ByVal fname1 As String, ByVal fname2 As String) As B
                         bw.Write(wavhead.datachunk)
                         bw.Write(wavhead.datsize)
                         For ii = 0 To datNum - 1
-                            Dim temp As Short = CShort(datalist(ii))
-                            bw.Write(temp)
+                            bw.Write(CShort(datalist(ii)))
                         Next
                         bw.Close()
                         fs.Close()

@@ -203,7 +203,7 @@ Module mdlPrint
         ' the width-to-height ratio. For example, 210 mm with a ratio of 1.5 gives 158 x 105 at x
         ' = 26, y = 70.
         imgWidth = CInt(mPrPaperW * 0.75)
-        imgHeight = CInt((imgWidth) / mPageMult)
+        imgHeight = CInt(imgWidth / mPageMult)
         locX = CInt((mPrPaperW - imgWidth) \ 2)
         locY = 70
 
