@@ -151,7 +151,7 @@ Public Class frmMain
         ' The channel index comes from the control name. A control renamed away from "CheckBox<n>"
         ' makes CByte throw.
         index = CByte(chBox.Name.Replace("CheckBox", ""))
-        If index >= 0 And index < 16 Then
+        If index >= 0 And index < CHMAX Then
             If mchkCH(index).Checked Then
                 ' A return of 0 means the unit opened. Any other value is an error code. On
                 ' failure the box is unchecked, and because Click is not raised by that, the
@@ -332,7 +332,7 @@ Public Class frmMain
 
         For i = 0 To 15
             If gCHSampling(i).devflg Then
-                If File.Exists(bfname & "_ID" & i.ToString & ".tu6") Then
+                If File.Exists(bfname & "_ID" & i.ToString & BINARYEXT) Then
                     If MessageBox.Show("上書きされるファイルがありますがよろしいですか？", "Message", MessageBoxButtons.YesNo) = DialogResult.No Then
                         rt = True
                         Exit For
@@ -376,7 +376,7 @@ Public Class frmMain
         triggerlevel = ConvDeviceLevelValue(chno)
         rt = Tusbs01vin1_Sampling_Stop(chno)
         If rt = 0 Then
-            rt = Tusbs01vin1_Sampling_Start(chno, gCHSampling(chno).setting.trgtype, triggerlevel, gCHSampling(chno).setting.pretrg, 1000000)
+            rt = Tusbs01vin1_Sampling_Start(chno, gCHSampling(chno).setting.trgtype, triggerlevel, gCHSampling(chno).setting.pretrg, TOTALLENMAX)
         End If
         Return rt
     End Function
@@ -456,7 +456,7 @@ Public Class frmMain
                     EnableButton(False)
                     lblDateTime.Text = gMeasStartDate.ToString("yyyy/MM/dd HH:mm:ss")
                     ' Each active channel is polled every 200 ms.
-                    Timer1.Interval = 200
+                    Timer1.Interval = TMINTERVAL
                     Timer1.Enabled = True
                 Else
                     EnableButton(True)
@@ -565,7 +565,7 @@ Public Class frmMain
     Private Function ReadSamplingData(chno As Short) As Short
         Dim rt As Short
         Dim trgflg As Byte, stflg As Byte, length As Integer
-        Dim smpdata(100000) As Short
+        Dim smpdata(DATBUFMAX) As Short
         Dim i As Integer
         Dim endflg As Boolean
         Dim sres As Short
