@@ -7,7 +7,7 @@ Public Class dlgFileSave
         "メモ４", _
         "メモ５" _
         }
-    'OKB
+    'OKボタン
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         '保存ファイルの設定
         With SaveFileDialog1
