@@ -332,7 +332,7 @@ Public Class frmMain
 
         For i = 0 To 15
             If gCHSampling(i).devflg Then
-                If File.Exists(bfname & "_ID" & i.ToString & BINARYEXT) Then
+                If File.Exists(GetChannelFilename(bfname, i)) Then
                     If MessageBox.Show("上書きされるファイルがありますがよろしいですか？", "Message", MessageBoxButtons.YesNo) = DialogResult.No Then
                         rt = True
                         Exit For
