@@ -624,15 +624,6 @@ Public Class frmMain
         Return rt
     End Function
 
-    Private Sub DispBackColorSmpResult(chno As Short, flg As Boolean)
-
-        If flg Then
-            mlblCH(chno).BackColor = System.Drawing.ColorTranslator.FromOle(RGB(128, 255, 128))
-        Else
-            mlblCH(chno).BackColor = System.Drawing.ColorTranslator.FromOle(RGB(255, 128, 128))
-        End If
-    End Sub
-
     ''' <summary>
     ''' Any nonzero result closes that channel's file and stops it: 1 shows green and -1 red. When
     ''' no channel is left sampling, the run ends and the buttons return to idle.
@@ -651,9 +642,9 @@ Public Class frmMain
                         WriteCHFileClose(i)
                         StopCHSampling(i)
                         If chres = 1 Then
-                            DispBackColorSmpResult(i, True)
+                            DispResultBackColor(i, True)
                         Else
-                            DispBackColorSmpResult(i, False)
+                            DispResultBackColor(i, False)
                         End If
                     End If
                 End If
